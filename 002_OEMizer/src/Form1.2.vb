@@ -14,7 +14,7 @@ Partial Public Class Form1
         navPanel.Columns(0).Width = SplitContainer2.Panel1.Width - 15
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         oemInfoPanel.Show()
         oemInfoPanel.Dock = DockStyle.Fill
         oemInfoPanel.BringToFront()

@@ -8,7 +8,7 @@ Partial Public Class Form1
     ''' Save runs before the temp folders are deleted, so settings are written while the session is
     ''' still intact.
     ''' </summary>
-    Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If Me.AlwaysSaveSettingsOnExitToolStripMenuItem.Checked = True Then
             Call saveSettings()
         End If

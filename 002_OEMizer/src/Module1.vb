@@ -398,15 +398,15 @@ loopstart:
                     tempstring = tempstring + writeEntry("HomeDST", "00000001", "dword:")
                 Case "(GMT-05:00) Eastern Standard Time"
                     stringtempstring = Form1.readResource("est.txt")
-                    tempstring = tempstring + writeReg("[HKEY_LOCAL_MACHINE\Software\Microsoft\Clock]", "GMT_OFFSET", "00000168", "dword:")
-                    tempstring = tempstring + writeEntry("AppInfo", "01,00,00,00,80,01,00,00,14,00,00,00,00,00,00,00,01,00,00,00,3A,01,00,\" + vbCrLf + "00,69,00,00,00,00,00,00,00,01,00,00,00", "hex:")
+                    tempstring = tempstring + writeReg("[HKEY_LOCAL_MACHINE\Software\Microsoft\Clock]", "GMT_OFFSET", "0000012C", "dword:")
+                    tempstring = tempstring + writeEntry("AppInfo", "01,00,00,00,80,01,00,00,23,00,00,00,00,00,00,00,01,00,00,00,3A,01,00,\" + vbCrLf + "00,69,00,00,00,00,00,00,00,01,00,00,00", "hex:")
                     tempstring = tempstring + writeEntry("AppState", "11", "hex:")
                     tempstring = tempstring + writeEntry("TZIndex", eventOn, "dword:")
                     tempstring = tempstring + writeEntry("HomeDST", "00000001", "dword:")
                 Case "(GMT-06:00) Central Standard Time"
                     stringtempstring = Form1.readResource("cst.txt")
-                    tempstring = tempstring + writeReg("[HKEY_LOCAL_MACHINE\Software\Microsoft\Clock]", "GMT_OFFSET", "0000012C", "dword:")
-                    tempstring = tempstring + writeEntry("AppInfo", "01,00,00,00,80,01,00,00,23,00,00,00,00,00,00,00,01,00,00,00,3A,01,00,\" + vbCrLf + "00,69,00,00,00,00,00,00,00,01,00,00,00", "hex:")
+                    tempstring = tempstring + writeReg("[HKEY_LOCAL_MACHINE\Software\Microsoft\Clock]", "GMT_OFFSET", "00000168", "dword:")
+                    tempstring = tempstring + writeEntry("AppInfo", "01,00,00,00,80,01,00,00,14,00,00,00,00,00,00,00,01,00,00,00,3A,01,00,\" + vbCrLf + "00,69,00,00,00,00,00,00,00,01,00,00,00", "hex:")
                     tempstring = tempstring + writeEntry("AppState", "11", "hex:")
                     tempstring = tempstring + writeEntry("TZIndex", eventOn, "dword:")
                     tempstring = tempstring + writeEntry("HomeDST", "00000001", "dword:")
@@ -1351,10 +1351,10 @@ loopstart:
                     Else
                         temp = temp.Replace("%syncContacts%", "1")
                     End If
-                    temp = temp.Replace("%peakFrequency%", itm.SubItems(8).Text)
-                    temp = temp.Replace("%bodyTruncation%", itm.SubItems(9).Text)
-                    temp = temp.Replace("%mailBodyTruncation%", itm.SubItems(10).Text)
-                    temp = temp.Replace("%mailFileAttachments%", itm.SubItems(11).Text)
+                    temp = temp.Replace("%peakFrequency%", itm.SubItems(11).Text)
+                    temp = temp.Replace("%bodyTruncation%", itm.SubItems(8).Text)
+                    temp = temp.Replace("%mailBodyTruncation%", itm.SubItems(9).Text)
+                    temp = temp.Replace("%mailFileAttachments%", itm.SubItems(10).Text)
                     sw.WriteLine(temp)
                 Next
             End If
@@ -1462,7 +1462,7 @@ loopstart:
         Dim dsmMaker As StreamWriter = New StreamWriter("OEMizer-BuildDSM.bat", False)
         ' The first line switches to the drive holding the application, such as C:, before the cd.
         ' The tool path is relative to OEM_FOLDER, so Tools must sit beside it.
-        dsmMaker.WriteLine(System.IO.Path.GetPathRoot(My.Application.Info.DirectoryPath).Substring(0, 2))
+        dsmMaker.WriteLine(Left(System.IO.Path.GetPathRoot(My.Application.Info.DirectoryPath), 2))
         dsmMaker.WriteLine("cd """ & OEM_FOLDER & """")
         dsmMaker.WriteLine("..\Tools\buildDSM.exe " & Form1.projectFolder.Text)
         dsmMaker.Flush()

@@ -9,7 +9,7 @@ Public Class todaykitchenadd
         entry = "[HKEY_LOCAL_MACHINE\Software\Microsoft\Today\Items\"
         ' The OEM folder is expected beside the application's folder, not inside it, and only its
         ' direct subfolders are scanned.
-        For Each strSubDir As String In Directory.GetDirectories(My.Application.Info.DirectoryPath.Substring(0, My.Application.Info.DirectoryPath.LastIndexOf("\")) + "\OEM")
+        For Each strSubDir As String In Directory.GetDirectories(Directory.GetParent(My.Application.Info.DirectoryPath).ToString + "\OEM")
             For Each inifile In Directory.GetFiles(strSubDir)
                 If Path.GetExtension(inifile) = ".rgu" Then
                     Dim sr As New StreamReader(inifile)
