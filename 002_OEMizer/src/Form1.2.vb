@@ -96,6 +96,9 @@ Partial Public Class Form1
         ' panel is never disabled from here.
         If panelID = "oemInfoPanel" Then
             e.NewValue = True
+            ' Mono's ListView takes no notice of NewValue, so the item is checked again once the
+            ' change is done; where NewValue is honoured, the item is still checked and this does nothing.
+            BeginInvoke(Sub() navPanel.Items(e.Index).Checked = True)
             Exit Sub
         End If
         ' Only direct children of Panel2 are searched, so the Tag must name a panel placed there.
