@@ -327,10 +327,10 @@ loopstart:
         Loop
 
         'short circuit most significant non-zero digit
-        'because it's value will always be 1
+        'because it's always 1: its value is 2 to the number of bits after it
         If Len(temp) <> 0 Then
-            temp = Left(temp, Len(temp) - 1)
-            dec = 1
+            temp = Right(temp, Len(temp) - 1)
+            dec = 2 ^ Len(temp)
         Else
             'read should return 0 since number is starting
             'with a string of leading zeros.
