@@ -61,6 +61,7 @@ Public Class DialogTests
     Private Shared Function ImportCab(ByVal f As Form1, ByVal cab As String, ByVal answer As Action(Of cabexploder)) As List(Of String)
         Dim messages As New List(Of String)
         f.navPanel.Items(12).Checked = True
+        f.OpenFileDialog1.InitialDirectory = Environment.CurrentDirectory
         Gui.Answering(Sub(d)
                           If TypeOf d Is cabexploder Then
                               d.BeginInvoke(Sub() answer(d))

@@ -7,6 +7,7 @@ Public Class EditorTests
                     f.navPanel.Items(12).Checked = True
                     File.WriteAllText("chosen.dll", "")
                     File.WriteAllText("dropped.txt", "")
+                    f.OpenFileDialog1.InitialDirectory = Environment.CurrentDirectory
                     Gui.Answering(Sub(d) Gui.ChooseFile(f.OpenFileDialog1, Path.GetFullPath("chosen.dll")), Sub() f.newFile.PerformClick())
                     Gui.DropFiles(f.filesList, Path.GetFullPath("dropped.txt"))
                     f.newShortcut.PerformClick()
