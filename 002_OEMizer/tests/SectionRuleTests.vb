@@ -116,21 +116,31 @@ Public Class SectionRuleTests
                 End Sub)
     End Sub
 
+    ''' <summary>Starts Form1 with the package folder "pkg" in the working folder.</summary>
+    Private Shared Function StartWithPackageFolder() As Form1
+        Dim f As Form1 = Gui.StartForm1()
+        Module1.OEM_FOLDER = Environment.CurrentDirectory & "\"
+        f.projectFolder.Text = "pkg"
+        Directory.CreateDirectory("pkg")
+        Return f
+    End Function
+
+    Private Shared Function WrittenProvxml() As String
+        Module1.rguPROVXML()
+        Return File.ReadAllText(Path.Combine("pkg", "mxip_myProv_100.provxml"))
+    End Function
+
     <Fact>
     Public Sub AccountRowsFillEveryPlaceholderOfTheirTemplates()
         Gui.Run(Sub()
-                    Dim f As Form1 = Gui.StartForm1()
-                    Module1.OEM_FOLDER = Environment.CurrentDirectory & "\"
-                    f.projectFolder.Text = "pkg"
-                    Directory.CreateDirectory("pkg")
+                    Dim f As Form1 = StartWithPackageFolder()
                     f.navPanel.Items(14).Checked = True
                     f.navPanel.Items(15).Checked = True
                     Dim pop As New ListViewItem(New String() {"Work", "user", "IMAP4", "in.host", "out.host", "dom", "Ann Smith", "pw", "a@b", "True", "Never", "1", "True", "alt", "altpw", "altdom", "-1", "0"})
                     f.popList.Items.Add(pop)
                     Dim exchange As New ListViewItem(New String() {"ann", "ex.host", "exdom", "expw", "False", "True", "False", "True", "BODY", "MAILBODY", "ATTACH", "PEAK"})
                     f.exchangeList.Items.Add(exchange)
-                    Module1.rguPROVXML()
-                    Dim prov As String = File.ReadAllText(Path.Combine("pkg", "mxip_myProv_100.provxml"))
+                    Dim prov As String = WrittenProvxml()
                     Assert.DoesNotMatch("%\w+%", prov)
                     For Each pair As String() In {
                             ({"SERVICENAME", "Work"}), ({"SERVICETYPE", "IMAP4"}), ({"NAME", "Ann Smith"}), ({"INSERVER", "in.host"}), ({"OUTSERVER", "out.host"}),
@@ -148,10 +158,7 @@ Public Class SectionRuleTests
     <Fact>
     Public Sub ExchangeSettingsSavedInTheEditorLandInTheirOwnPlaces()
         Gui.Run(Sub()
-                    Dim f As Form1 = Gui.StartForm1()
-                    Module1.OEM_FOLDER = Environment.CurrentDirectory & "\"
-                    f.projectFolder.Text = "pkg"
-                    Directory.CreateDirectory("pkg")
+                    Dim f As Form1 = StartWithPackageFolder()
                     f.navPanel.Items(15).Checked = True
                     f.newExchange.PerformClick()
                     Gui.SelectOnly(f.exchangeList, 0)
@@ -160,8 +167,7 @@ Public Class SectionRuleTests
                     f.exMailAttachments.Text = "2048"
                     f.exPeakFrequency.Text = "Never"
                     f.exchangeSave.PerformClick()
-                    Module1.rguPROVXML()
-                    Dim prov As String = File.ReadAllText(Path.Combine("pkg", "mxip_myProv_100.provxml"))
+                    Dim prov As String = WrittenProvxml()
                     Assert.Contains("<parm name=""BodyTruncation"" value=""0""/>", prov)
                     Assert.Contains("<parm name=""MailBodyTruncation"" value=""-1""/>", prov)
                     Assert.Contains("<parm name=""MailFileAttachments"" value=""2048""/>", prov)
