@@ -1,20 +1,9 @@
 ''' <summary>Jobs O3 and O4: Create OEM and Text Only, and the rules of the sections they write.</summary>
 Public Class CreateOemTests
-    Private Shared Function PackageFolder(ByVal f As Form1) As String
-        Return Path.Combine(Environment.CurrentDirectory, "OEM", f.projectFolder.Text)
-    End Function
-
-    ''' <summary>Starts Form1 with its OEM folder in the working folder.</summary>
-    Private Shared Function StartInWorkingFolder() As Form1
-        Dim f As Form1 = Gui.StartForm1()
-        Module1.OEM_FOLDER = Environment.CurrentDirectory & "\OEM\"
-        Return f
-    End Function
-
     <Fact>
     Public Sub CreateOemWritesThePackageFolderFromEveryCheckedPage()
         Gui.Run(Sub()
-                    Dim f As Form1 = StartInWorkingFolder()
+                    Dim f As Form1 = Gui.StartInWorkingFolder()
                     For Each page As Integer In New Integer() {0, 1, 2, 3, 4, 5, 7, 8, 9, 10, 12, 13, 14, 15, 16}
                         f.navPanel.Items(page).Checked = True
                     Next
@@ -35,7 +24,7 @@ Public Class CreateOemTests
 
                     f.createOEM.PerformButtonClick()
 
-                    Dim folder As String = PackageFolder(f)
+                    Dim folder As String = Gui.PackageFolder(f)
                     Dim rgu As String = File.ReadAllText(Path.Combine(folder, Module1.OEM_Guid & ".rgu"))
                     Assert.Equal(New Byte() {&HFF, &HFE}, File.ReadAllBytes(Path.Combine(folder, Module1.OEM_Guid & ".rgu")).Take(2).ToArray)
                     For Each section As String In New String() {"AutoRun (Customizations)", "First Boot Settings", "Owner Info", "Today & Appearance", "Sounds and Notifications", "Button Mapping", "Phone & Data", "Messaging", "Internet & PIE", "Power and Screen", "Your Additional Entries"}
@@ -64,13 +53,13 @@ Public Class CreateOemTests
     <Fact>
     Public Sub CreateOemRefusesAnEmptyNameOrFolderAndDeletesAnOldFolderOnlyAfterOk()
         Gui.Run(Sub()
-                    Dim f As Form1 = StartInWorkingFolder()
-                    Dim folder As String = PackageFolder(f)
+                    Dim f As Form1 = Gui.StartInWorkingFolder()
+                    Dim folder As String = Gui.PackageFolder(f)
                     f.projectName.Text = ""
                     Dim shown = Gui.Answering(Sub(d) d.Close(), Sub() f.createOEM.PerformButtonClick())
                     Assert.Equal("You must name your project.", Gui.MessageText(shown.Single))
                     f.projectName.Text = "Mine"
-                    folder = PackageFolder(f)
+                    folder = Gui.PackageFolder(f)
                     Dim name As String = f.projectFolder.Text
                     f.projectFolder.Text = ""
                     shown = Gui.Answering(Sub(d) d.Close(), Sub() f.createOEM.PerformButtonClick())
@@ -111,7 +100,7 @@ Public Class CreateOemTests
     <Fact>
     Public Sub TextOnlyWritesTheThreePersonalOemFiles()
         Gui.Run(Sub()
-                    Dim f As Form1 = StartInWorkingFolder()
+                    Dim f As Form1 = Gui.StartInWorkingFolder()
                     f.navPanel.Items(0).Checked = True
                     f.navPanel.Items(12).Checked = True
                     f.navPanel.Items(13).Checked = True

@@ -57,6 +57,18 @@ Module Gui
         Return main
     End Function
 
+    ''' <summary>The package folder that Create OEM writes for Form1's folder name.</summary>
+    Public Function PackageFolder(ByVal f As Form1) As String
+        Return Path.Combine(Environment.CurrentDirectory, "OEM", f.projectFolder.Text)
+    End Function
+
+    ''' <summary>Starts Form1 with its OEM folder in the working folder.</summary>
+    Public Function StartInWorkingFolder() As Form1
+        Dim f As Form1 = StartForm1()
+        Module1.OEM_FOLDER = Environment.CurrentDirectory & "\OEM\"
+        Return f
+    End Function
+
     ''' <summary>Runs [step]; each modal form it opens is handed to answer once, which must close it.</summary>
     Public Function Answering(ByVal answer As Action(Of Form), ByVal [step] As Action) As List(Of Form)
         Dim seen As New List(Of Form)

@@ -116,18 +116,16 @@ Public Class SectionRuleTests
                 End Sub)
     End Sub
 
-    ''' <summary>Starts Form1 with the package folder "pkg" in the working folder.</summary>
+    ''' <summary>Starts Form1 with its OEM folder in the working folder and its package folder made.</summary>
     Private Shared Function StartWithPackageFolder() As Form1
-        Dim f As Form1 = Gui.StartForm1()
-        Module1.OEM_FOLDER = Environment.CurrentDirectory & "\"
-        f.projectFolder.Text = "pkg"
-        Directory.CreateDirectory("pkg")
+        Dim f As Form1 = Gui.StartInWorkingFolder()
+        Directory.CreateDirectory(Gui.PackageFolder(f))
         Return f
     End Function
 
     Private Shared Function WrittenProvxml() As String
         Module1.rguPROVXML()
-        Return File.ReadAllText(Path.Combine("pkg", "mxip_myProv_100.provxml"))
+        Return File.ReadAllText(Path.Combine(Gui.PackageFolder(OEMizer.My.MyProject.Forms.Form1), "mxip_myProv_100.provxml"))
     End Function
 
     <Fact>
