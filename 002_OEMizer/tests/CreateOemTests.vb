@@ -54,12 +54,11 @@ Public Class CreateOemTests
     Public Sub CreateOemRefusesAnEmptyNameOrFolderAndDeletesAnOldFolderOnlyAfterOk()
         Gui.Run(Sub()
                     Dim f As Form1 = Gui.StartInWorkingFolder()
-                    Dim folder As String = Gui.PackageFolder(f)
                     f.projectName.Text = ""
                     Dim shown = Gui.Answering(Sub(d) d.Close(), Sub() f.createOEM.PerformButtonClick())
                     Assert.Equal("You must name your project.", Gui.MessageText(shown.Single))
                     f.projectName.Text = "Mine"
-                    folder = Gui.PackageFolder(f)
+                    Dim folder As String = Gui.PackageFolder(f)
                     Dim name As String = f.projectFolder.Text
                     f.projectFolder.Text = ""
                     shown = Gui.Answering(Sub(d) d.Close(), Sub() f.createOEM.PerformButtonClick())
