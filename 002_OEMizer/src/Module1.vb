@@ -1243,7 +1243,7 @@ loopstart:
                     temp = temp.Replace("%authName%", itm.SubItems(1).Text)
                     temp = temp.Replace("%autSecret%", itm.SubItems(7).Text)
                     temp = temp.Replace("%replyAddr%", itm.SubItems(8).Text)
-                    If Form1.popAuthRequired.Checked Then
+                    If itm.SubItems(9).Text = "True" Then
                         temp = temp.Replace("%authRequired%", "1")
                     Else
                         temp = temp.Replace("%authRequired%", "0")

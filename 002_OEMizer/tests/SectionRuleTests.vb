@@ -136,6 +136,11 @@ Public Class SectionRuleTests
                     f.navPanel.Items(15).Checked = True
                     Dim pop As New ListViewItem(New String() {"Work", "user", "IMAP4", "in.host", "out.host", "dom", "Ann Smith", "pw", "a@b", "True", "Never", "1", "True", "alt", "altpw", "altdom", "-1", "0"})
                     f.popList.Items.Add(pop)
+                    Dim home As ListViewItem = pop.Clone()
+                    home.Text = "Home"
+                    home.SubItems(9).Text = "False"
+                    f.popList.Items.Add(home)
+                    Gui.SelectOnly(f.popList, 1)
                     Dim exchange As New ListViewItem(New String() {"ann", "ex.host", "exdom", "expw", "False", "True", "False", "True", "BODY", "MAILBODY", "ATTACH", "PEAK"})
                     f.exchangeList.Items.Add(exchange)
                     Dim prov As String = WrittenProvxml()
@@ -148,6 +153,10 @@ Public Class SectionRuleTests
                             ({"PeakFrequency", "PEAK"}), ({"BodyTruncation", "BODY"}), ({"MailBodyTruncation", "MAILBODY"}), ({"MailFileAttachments", "ATTACH"})}
                         Assert.Contains("<parm name=""" & pair(0) & """ value=""" & pair(1) & """/>", prov)
                     Next
+                    Dim accounts As String() = prov.Split(New String() {"<characteristic type=""EMAIL2"">"}, StringSplitOptions.None)
+                    Assert.Contains("<parm name=""AUTHREQUIRED"" value=""1""/>", accounts(1))
+                    Assert.Contains("<parm name=""SERVICENAME"" value=""Home""/>", accounts(2))
+                    Assert.Contains("<parm name=""AUTHREQUIRED"" value=""0""/>", accounts(2))
                     Assert.Matches("<characteristic type=""Mail"">\s*<parm name=""Enabled"" value=""1""/>", prov)
                     Assert.Matches("<characteristic type=""Calendar"">\s*<parm name=""Enabled"" value=""0""/>", prov)
                 End Sub)
