@@ -91,7 +91,7 @@ Partial Public Class EventListView
         Return Win32.CDRF_DODEFAULT
     End Function
 
-    Private Event OnitemPrePaint(ByRef newValue As Integer, ByRef handled As Boolean, ByVal idCtrl As Integer, ByRef nmcd As Win32.NMCUSTOMDRAW) Implements ICustomDraw.OnItemPrePaint
+    Event OnitemPrePaint(ByRef newValue As Integer, ByRef handled As Boolean, ByVal idCtrl As Integer, ByRef nmcd As Win32.NMCUSTOMDRAW) Implements ICustomDraw.OnItemPrePaint
     Public Function fOnItemPrePaint(ByRef handled As Boolean, ByVal idCtrl As Integer, ByRef nmcd As Win32.NMCUSTOMDRAW) As Integer Implements ICustomDraw.fOnItemPrePaint
         Dim newValue As Integer = Win32.CDRF_DODEFAULT
         RaiseEvent OnitemPrePaint(newValue, handled, idCtrl, nmcd)

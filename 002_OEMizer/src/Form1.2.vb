@@ -274,16 +274,16 @@ Partial Public Class Form1
         End If
         If filesList.SelectedItems.Count = 1 Then
             filesList.SelectedItems.Item(0).SubItems(2).Text = fileDestination.Text
-            If filenamebox.Text = "" Then
-                ' For a shortcut, Tag holds the link target rather than a source path, so the
-                ' fallback name comes from that.
-                filenamebox.Text = Path.GetFileName(filesList.SelectedItems.Item(0).Tag)
-            End If
-            filesList.SelectedItems.Item(0).Text = filenamebox.Text
             If filesList.SelectedItems.Item(0).SubItems(1).Text = "Shortcut" Then
                 filesList.SelectedItems.Item(0).Tag = sCutLink.Text
 
             End If
+            If filenamebox.Text = "" Then
+                ' For a shortcut, Tag holds the link target just stored rather than a source
+                ' path, so the fallback name comes from that.
+                filenamebox.Text = Path.GetFileName(filesList.SelectedItems.Item(0).Tag)
+            End If
+            filesList.SelectedItems.Item(0).Text = filenamebox.Text
         ElseIf filesList.SelectedItems.Count > 1 Then
             For Each item As ListViewItem In filesList.SelectedItems
                 item.SubItems.Item(2).Text = fileDestination.Text

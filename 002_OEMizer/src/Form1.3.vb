@@ -525,6 +525,7 @@ Partial Public Class Form1
                     'We've found a provisioning file.
                     Dim provSR As New StreamReader(pr)
                     Dim provData As String = provSR.ReadToEnd
+                    provSR.Close()
                     provBox.AppendText(vbCrLf & cleanProvxml(provData))
                     provBox.ScrollToCaret()
                 End If
@@ -556,6 +557,7 @@ Partial Public Class Form1
                     'We've found a registry file.
                     Dim regSR As New StreamReader(pr)
                     Dim regData As String = regSR.ReadToEnd
+                    regSR.Close()
                     regBox.AppendText(vbCrLf & cleanReg(regData))
                     regBox.ScrollToCaret()
                 End If

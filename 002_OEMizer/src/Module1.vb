@@ -501,9 +501,8 @@ loopstart:
         Dim AllSettings As String = allmute
         If Form1.navPanel.Items(4).Checked Then
             writeToStatus("Adding Personal->Sound & Notifications Settings To RGU...")
-            ' Only five combinations are mapped: all three, events and programs, programs and
-            ' alarms, programs alone, and none. Any other combination, such as events alone or
-            ' alarms alone, keeps the allmute starting value.
+            ' Alarm sounds depend on program sounds, as on the Sounds page, so events without
+            ' programs give eventOn whatever the alarms box holds, and alarms alone stay allmute.
             If Form1.setSoundEvents.Checked = True And Form1.setSoundPrograms.Checked = True And Form1.setSoundAlarms.Checked = True Then
                 AllSettings = AllOn
             ElseIf Form1.setSoundEvents.Checked = True And Form1.setSoundPrograms.Checked = True Then
@@ -514,6 +513,8 @@ loopstart:
                 AllSettings = programOn
             ElseIf Form1.setSoundEvents.Checked = False And Form1.setSoundPrograms.Checked = False And Form1.setSoundAlarms.Checked = False Then
                 AllSettings = allmute
+            ElseIf Form1.setSoundEvents.Checked = True Then
+                AllSettings = eventOn
             End If
             tempstring = tempstring & writeReg("[HKEY_CURRENT_USER\ControlPanel\Volume]", "Mute", AllSettings, "dword:")
             ' Screen and Key are bare entries, so they go under the Volume key written just above.
@@ -690,12 +691,12 @@ loopstart:
             Else
                 tempstring = tempstring & writeEntry("AllowCookies", allmute, "dword:")
             End If
-            ' Both counts go in as padded text without hex conversion.
-            tempstring = tempstring & writeEntry("MaxConnectionsPerServer", fillDword(Form1.setPIEConnections.Text), "dword:")
-            tempstring = tempstring & writeEntry("MaxRequestThreads", fillDword(Form1.setPIERequests.Text), "dword:")
+            ' Both counts are decimal text, converted to hex for the dword.
+            tempstring = tempstring & writeEntry("MaxConnectionsPerServer", fillDword(Hex(Form1.setPIEConnections.Text)), "dword:")
+            tempstring = tempstring & writeEntry("MaxRequestThreads", fillDword(Hex(Form1.setPIERequests.Text)), "dword:")
             tempstring = tempstring & writeReg("[HKEY_LOCAL_MACHINE\Software\Microsoft\Internet Explorer\Abouturls]", "home_0409", Form1.setPiePage.Text, "", "")
-            ' The days text loses its " days" suffix and is padded as it stands.
-            tempstring = tempstring & writeReg("[HKEY_LOCAL_MACHINE\Software\Microsoft\Internet Explorer\Main]", "DaysToKeep", fillDword(Form1.setHistoryDays.Text.Replace(" days", "")), "dword:", "")
+            ' The days text loses its " days" suffix and is converted to hex.
+            tempstring = tempstring & writeReg("[HKEY_LOCAL_MACHINE\Software\Microsoft\Internet Explorer\Main]", "DaysToKeep", fillDword(Hex(Form1.setHistoryDays.Text.Replace(" days", ""))), "dword:", "")
             If Form1.pieWarning.Checked Then
                 ' Backslashes are doubled here because writeEntry escapes only quotes.
                 tempstring = tempstring & writeReg("[HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Shell Folders]", "Cache", Form1.pieCache.Text.Replace("\", "\\"), "", "")
@@ -796,12 +797,12 @@ loopstart:
             tempstring = tempstring & writeReg("[HKEY_LOCAL_MACHINE\COMM]", "AutoRunCFG", Form1.setAutoRunCfg.Text.Replace("\", "\\"), "")
             tempstring = tempstring & writeEntry("AutoRun", Form1.setAutoRunExe.Text.Replace("\", "\\"), "")
             Dim filename As String
-            ' Both names are relative, so the file goes to the current working directory, not to
-            ' the project folder.
+            ' The text-only preview goes to the current working directory; a full build puts
+            ' Config.txt in the project folder.
             If textonly Then
                 filename = "PersonalOEM-Config.txt"
             Else
-                filename = "Config.txt"
+                filename = OEM_FOLDER + Form1.projectFolder.Text + "\Config.txt"
             End If
 
             Dim sw As StreamWriter
@@ -830,11 +831,12 @@ loopstart:
     End Function
     ''' <summary>
     ''' Returns one initflashfiles.txt line declaring fname in destination as a copy of
-    ''' \Windows\fname. A destination of exactly \Windows\ returns nothing. Any other spelling, such
-    ''' as \Windows without the final backslash, still gets a line.
+    ''' \Windows\fname. A destination of exactly \Windows\, or an empty one, which means \Windows\,
+    ''' returns nothing. Any other spelling, such as \Windows without the final backslash, still
+    ''' gets a line.
     ''' </summary>
     Public Function writeInitFile(ByVal fname As String, ByVal destination As String) As String
-        If destination = "\Windows\" Then
+        If destination = "\Windows\" Or destination = "" Then
             Return ""
         Else
             Return "Directory(""" + destination + """):-File(""" + fname + """,""\Windows\" + fname + """)" + vbCrLf
@@ -879,18 +881,18 @@ loopstart:
             ' Tap and Hold Dot
             Dim r, g, b As String
             ' The three bytes are written in R, G, B order followed by a 00 byte. Hex gives a
-            ' single "0" for zero, which is padded to 00.
+            ' single digit below 16, which is padded to two.
             r = Hex(Form1.setTapDots.BackColor.R)
             g = Hex(Form1.setTapDots.BackColor.G)
             b = Hex(Form1.setTapDots.BackColor.B)
-            If r = "0" Then
-                r = "00"
+            If Len(r) = 1 Then
+                r = "0" & r
             End If
-            If g = "0" Then
-                g = "00"
+            If Len(g) = 1 Then
+                g = "0" & g
             End If
-            If b = "0" Then
-                b = "00"
+            If Len(b) = 1 Then
+                b = "0" & b
             End If
 
             tempstring = tempstring & writeReg("[HKEY_LOCAL_MACHINE\Software\Microsoft\Color]", "40", r + "," + g + "," + b + ",00", "hex:", "Tap and Hold Dots Color")
@@ -964,7 +966,7 @@ loopstart:
                             End If
                         End If
                 End Select
-                tempstring = tempstring & writeEntry("Order", fillDword(itm.Index), "dword:")
+                tempstring = tempstring & writeEntry("Order", fillDword(Hex(itm.Index)), "dword:")
 
             Next
             ' Each choice sets both values; any other text writes nothing.
@@ -996,9 +998,8 @@ loopstart:
         If Form1.navPanel.Items(12).Checked Then
             writeToStatus("Creating initflashfiles.txt and Copying Files...")
 
-            ' The exe and dll entries built below are bare "path"=hex: lines. They follow this
-            ' AppInstall key when securityAppInstall is checked; otherwise they follow whatever
-            ' key the RGU wrote last.
+            ' The exe and dll entries built below are bare "path"=hex: lines under this
+            ' AppInstall key, so they are written only when securityAppInstall is checked.
             If Form1.securityAppInstall.Checked Then
                 tempstring = tempstring + vbCrLf + "[HKEY_LOCAL_MACHINE\Security\AppInstall\" + Form1.projectName.Text + "\ExecutableFiles]" + vbCrLf
             End If
@@ -1019,7 +1020,7 @@ loopstart:
                         i.Text = i.Text + ".lnk"
                     End If
                     ' This runs before the empty-destination default below, so it sees the
-                    ' destination as typed.
+                    ' destination as typed; an empty one writes no line, as \Windows\ does.
                     inittempstring = inittempstring + writeInitFile(i.Text, i.SubItems(2).Text) 'add entry to init file
                     tempstring2 = ""
                     ' The list item is changed in place, so later runs and the UI also see
@@ -1051,7 +1052,7 @@ loopstart:
 
                     End If
 
-                    If tempstring2 <> "" Then
+                    If tempstring2 <> "" And Form1.securityAppInstall.Checked Then
                         tempstring = tempstring + """" + tempstring2 + """=hex:" + vbCrLf
                     End If
 
@@ -1173,30 +1174,29 @@ loopstart:
     End Function
     ''' <summary>
     ''' Writes option.xml and an empty GUID-named .dsm file in the project folder. Text fields are
-    ''' inserted as they stand, without XML escaping, so they must not contain markup characters
-    ''' such as &lt; or &amp;. The checked attribute gets True or False from the Boolean.
+    ''' XML-escaped. The checked attribute gets True or False from the Boolean.
     ''' </summary>
     Public Sub createOption()
         Dim sw As New StreamWriter(OEM_FOLDER + Form1.projectFolder.Text + "\option.xml", False, System.Text.Encoding.UTF8)
         sw.WriteLine("<?xml version=""1.0"" encoding=""UTF-8"" standalone=""yes""?>")
         sw.WriteLine("<Items>")
-        sw.WriteLine("<Item name=""" & Form1.projectName.Text & """ group=""" & Form1.projectGroup.Text & """ checked=""" & Form1.projectEnabled.Checked & """>")
-        sw.WriteLine("<Tip>" + Form1.projectTip.Text + "</Tip>")
+        sw.WriteLine("<Item name=""" & System.Security.SecurityElement.Escape(Form1.projectName.Text) & """ group=""" & System.Security.SecurityElement.Escape(Form1.projectGroup.Text) & """ checked=""" & Form1.projectEnabled.Checked & """>")
+        sw.WriteLine("<Tip>" + System.Security.SecurityElement.Escape(Form1.projectTip.Text) + "</Tip>")
         sw.WriteLine("<Guid type=""p"">" + OEM_Guid + "</Guid>")
         If Not Form1.projectAuthor.Text = "" Then
-            sw.WriteLine("<OEMAuthor>" + Form1.projectAuthor.Text + "</OEMAuthor>")
+            sw.WriteLine("<OEMAuthor>" + System.Security.SecurityElement.Escape(Form1.projectAuthor.Text) + "</OEMAuthor>")
         End If
         If Not Form1.projectDate.Text = "" Then
-            sw.WriteLine("<OEMDate>" + Form1.projectDate.Text + "</OEMDate>")
+            sw.WriteLine("<OEMDate>" + System.Security.SecurityElement.Escape(Form1.projectDate.Text) + "</OEMDate>")
         End If
         If Not Form1.projectVersion.Text = "" Then
-            sw.WriteLine("<OEMVersion>" + Form1.projectVersion.Text + "</OEMVersion>")
+            sw.WriteLine("<OEMVersion>" + System.Security.SecurityElement.Escape(Form1.projectVersion.Text) + "</OEMVersion>")
         End If
         If Not Form1.projectAppVersion.Text = "" Then
-            sw.WriteLine("<AppVersion>" + Form1.projectAppVersion.Text + "</AppVersion>")
+            sw.WriteLine("<AppVersion>" + System.Security.SecurityElement.Escape(Form1.projectAppVersion.Text) + "</AppVersion>")
         End If
         If Not Form1.projectWebsite.Text = "" Then
-            sw.WriteLine("<AppAuthorURL>" + Form1.projectWebsite.Text + "</AppAuthorURL>")
+            sw.WriteLine("<AppAuthorURL>" + System.Security.SecurityElement.Escape(Form1.projectWebsite.Text) + "</AppAuthorURL>")
         End If
         sw.WriteLine("</Item>")
         sw.WriteLine("</Items>")
@@ -1214,9 +1214,9 @@ loopstart:
 
     ''' <summary>
     ''' Writes one provisioning file when any of pages 14, 15 or 16 is checked, or page 7 with
-    ''' setDisableData. Each block fills a resource template with %name% placeholders. Replace
-    ''' leaves a placeholder untouched when its spelling differs from the template, so the names
-    ''' here must match the template text exactly.
+    ''' setDisableData. Each block fills a resource template with %name% placeholders, typed
+    ''' text XML-escaped. Replace leaves a placeholder untouched when its spelling differs from
+    ''' the template, so the names here must match the template text exactly.
     ''' </summary>
     Public Sub rguPROVXML()
         'go thru all the listviews
@@ -1234,15 +1234,15 @@ loopstart:
                     temp = Form1.readResource("zzmxip_imapNpop_100.provxml")
                     ' Each account gets a fresh random GUID, so the file differs on every run.
                     temp = temp.Replace("%GUID%", System.Guid.NewGuid.ToString)
-                    temp = temp.Replace("%serviceName%", itm.SubItems(0).Text)
-                    temp = temp.Replace("%name%", itm.SubItems(6).Text)
+                    temp = temp.Replace("%serviceName%", System.Security.SecurityElement.Escape(itm.SubItems(0).Text))
+                    temp = temp.Replace("%name%", System.Security.SecurityElement.Escape(itm.SubItems(6).Text))
                     temp = temp.Replace("%serviceType%", itm.SubItems(2).Text)
-                    temp = temp.Replace("%inServer%", itm.SubItems(3).Text)
-                    temp = temp.Replace("%outServer%", itm.SubItems(4).Text)
-                    temp = temp.Replace("%domain%", itm.SubItems(5).Text)
-                    temp = temp.Replace("%authName%", itm.SubItems(1).Text)
-                    temp = temp.Replace("%autSecret%", itm.SubItems(7).Text)
-                    temp = temp.Replace("%replyAddr%", itm.SubItems(8).Text)
+                    temp = temp.Replace("%inServer%", System.Security.SecurityElement.Escape(itm.SubItems(3).Text))
+                    temp = temp.Replace("%outServer%", System.Security.SecurityElement.Escape(itm.SubItems(4).Text))
+                    temp = temp.Replace("%domain%", System.Security.SecurityElement.Escape(itm.SubItems(5).Text))
+                    temp = temp.Replace("%authName%", System.Security.SecurityElement.Escape(itm.SubItems(1).Text))
+                    temp = temp.Replace("%autSecret%", System.Security.SecurityElement.Escape(itm.SubItems(7).Text))
+                    temp = temp.Replace("%replyAddr%", System.Security.SecurityElement.Escape(itm.SubItems(8).Text))
                     If itm.SubItems(9).Text = "True" Then
                         temp = temp.Replace("%authRequired%", "1")
                     Else
@@ -1261,9 +1261,9 @@ loopstart:
                     Else
                         temp = temp.Replace("%SMTPALT%", "0")
                     End If
-                    temp = temp.Replace("%SMTPALTUSER%", itm.SubItems(13).Text)
-                    temp = temp.Replace("%SMTPALTPASS%", itm.SubItems(14).Text)
-                    temp = temp.Replace("%SMTPALTDOMAIN%", itm.SubItems(15).Text)
+                    temp = temp.Replace("%SMTPALTUSER%", System.Security.SecurityElement.Escape(itm.SubItems(13).Text))
+                    temp = temp.Replace("%SMTPALTPASS%", System.Security.SecurityElement.Escape(itm.SubItems(14).Text))
+                    temp = temp.Replace("%SMTPALTDOMAIN%", System.Security.SecurityElement.Escape(itm.SubItems(15).Text))
                     temp = temp.Replace("%retrieve%", itm.SubItems(16).Text)
                     temp = temp.Replace("%keepmax%", itm.SubItems(17).Text)
                     sw.WriteLine(temp)
@@ -1325,10 +1325,10 @@ loopstart:
                 For Each itm In Form1.exchangeList.Items
                     Dim temp As String = ""
                     temp = Form1.readResource("zzmxip_mail2web_100.provxml")
-                    temp = temp.Replace("%user%", itm.SubItems(0).Text)
-                    temp = temp.Replace("%server%", itm.SubItems(1).Text)
-                    temp = temp.Replace("%domain%", itm.SubItems(2).Text)
-                    temp = temp.Replace("%pass%", itm.SubItems(3).Text)
+                    temp = temp.Replace("%user%", System.Security.SecurityElement.Escape(itm.SubItems(0).Text))
+                    temp = temp.Replace("%server%", System.Security.SecurityElement.Escape(itm.SubItems(1).Text))
+                    temp = temp.Replace("%domain%", System.Security.SecurityElement.Escape(itm.SubItems(2).Text))
+                    temp = temp.Replace("%pass%", System.Security.SecurityElement.Escape(itm.SubItems(3).Text))
                     ' Only the exact text False gives 0; anything else, including an empty cell,
                     ' gives 1.
                     If itm.SubItems(4).Text = "False" Then
@@ -1374,7 +1374,7 @@ loopstart:
     ''' <summary>
     ''' Builds every section in a fixed order, and that order is the order of sections in the RGU.
     ''' With textOnly, the RGU, config and init list are written as PersonalOEM- files in the
-    ''' current directory.
+    ''' current directory, and no provisioning file is written.
     ''' </summary>
     Public Sub compileRGU(ByVal textOnly As Boolean)
         If Not Directory.Exists(OEM_FOLDER + Form1.projectFolder.Text) And Not textOnly Then
@@ -1401,8 +1401,9 @@ loopstart:
         RGU = RGU + rguMessaging()
         RGU = RGU + rguPIE()
         RGU = RGU + rguPower()
-        ' Writes its own provisioning file and adds nothing to RGU.
-        rguPROVXML()
+        ' Writes its own provisioning file in the project folder and adds nothing to RGU, so
+        ' the text-only preview skips it.
+        If Not textOnly Then rguPROVXML()
         ' rguFiles output is appended without a header comment of its own.
         RGU = RGU + rguFiles(textOnly)
         If Not textOnly Then

@@ -94,7 +94,7 @@ Public Class cabexploder
             End If
             If datatype IsNot Nothing Then
                 'In some very rare cases the path can be on 1 line and the file on the next, this corrects that
-                If datatype.Contains("%CE1%") Or datatype.Contains("Program Files") And trans = "install" Then
+                If (datatype.Contains("%CE1%") Or datatype.Contains("Program Files")) And trans = "install" Then
                     ' A type of exactly "%CE1%\X" stores X as the application folder, e.g.
                     ' "%CE1%\MyApp" gives destPath "MyApp". It also clears destatt so the files
                     ' default to \Windows.
@@ -150,7 +150,7 @@ Public Class cabexploder
                                 End If
                                 If val.Contains("%CE1%") Then
                                     If val.Substring(0, val.LastIndexOf("\") + 1) = "%CE1%\" & destPath & "\" Then
-                                        val = ("\Windows")
+                                        val = ("\Windows\" & val.Substring(val.LastIndexOf("\") + 1))
                                     ElseIf val.Substring(0, val.LastIndexOf("\") + 1) = """%CE1%\" & destPath & "\" Then
                                         val = ("""\Windows\" & val.Substring(val.LastIndexOf("\") + 1))
                                     End If
@@ -158,14 +158,15 @@ Public Class cabexploder
                                 If val.Contains("%CE2%") Then
                                     val = val.Replace("%CE2%", "\Windows")
                                 End If
-                                If val.Contains("\Program Files\") Or val.Contains("%CE1%") Then
+                                If val.Contains("\Program Files\") Or (val.Contains("%CE1%") And val.Contains("\")) Then
                                     ' Everything before the last backslash becomes \Windows, e.g.
-                                    ' "\Program Files\MyApp\a.exe" gives "\Windows\a.exe".
+                                    ' "\Program Files\MyApp\a.exe" gives "\Windows\a.exe". A bare
+                                    ' %CE1% is replaced below.
                                     val = (val.Replace(val.Substring(0, val.LastIndexOf("\")), "\Windows"))
                                 End If
                                 ' Backslashes in the name and data are doubled because
                                 ' registry-file strings escape them.
-                                importRegs.Text &= Module1.writeReg("[" & regKey & "]", nam.Replace("\", "\\"), val.Replace("%InstallDir%", "\Windows").Replace("\", "\\"), valType, "")
+                                importRegs.Text &= Module1.writeReg("[" & regKey & "]", nam.Replace("\", "\\"), val.Replace("%InstallDir%", "\Windows").Replace("%CE1%", "\Windows").Replace("\", "\\"), valType, "")
                             End If
                         Else
                             If datatype.Contains("%InstallDir%") Then

@@ -13,10 +13,13 @@ Public Class CreateOemTests
                     f.buttonList.Items(2).Checked = True
                     f.setDisableData.Checked = True
                     f.ConfigTxt.Text = "CFG:1"
+                    f.setHistoryDays.Text = "20 days"
+                    f.setPIEConnections.Text = "10"
                     File.WriteAllText("app.exe", "binary")
                     Gui.DropFiles(f.filesList, Path.GetFullPath("app.exe"))
                     f.newShortcut.PerformClick()
                     f.filesList.Items(1).Tag = "\Windows\app.exe"
+                    f.filesList.Items(0).SubItems(2).Text = ""
                     f.regBox.Text = "[HKEY_CURRENT_USER\Mine]" & vbCrLf & """A""=""1"""
                     f.popNew.PerformClick()
                     f.newExchange.PerformClick()
@@ -32,18 +35,22 @@ Public Class CreateOemTests
                     Next
                     Assert.Contains("""TimeZoneInformation""=hex:2C,01,00,00", rgu)
                     Assert.Contains("[HKEY_CURRENT_USER\Mine]", rgu)
+                    Assert.Contains("""MaxConnectionsPerServer""=dword:0000000A", rgu)
+                    Assert.Contains("""DaysToKeep""=dword:00000014", rgu)
                     Assert.Equal(0, New FileInfo(Path.Combine(folder, Module1.OEM_Guid & ".dsm")).Length)
                     Assert.Contains("<Guid type=""p"">" & Module1.OEM_Guid & "</Guid>", File.ReadAllText(Path.Combine(folder, "option.xml")))
                     Assert.Equal("binary", File.ReadAllText(Path.Combine(folder, "app.exe")))
                     Assert.Equal("23#""\Windows\app.exe""", File.ReadAllText(Path.Combine(folder, "New Shortcut.lnk")).Trim)
-                    Assert.Contains("Directory(""\Windows\Start Menu\Programs\""):-File(""New Shortcut.lnk"",""\Windows\New Shortcut.lnk"")", File.ReadAllText(Path.Combine(folder, "initflashfiles.txt")))
+                    Dim initFiles As String = File.ReadAllText(Path.Combine(folder, "initflashfiles.txt"))
+                    Assert.Contains("Directory(""\Windows\Start Menu\Programs\""):-File(""New Shortcut.lnk"",""\Windows\New Shortcut.lnk"")", initFiles)
+                    Assert.DoesNotContain("app.exe", initFiles)
                     Dim prov As String = File.ReadAllText(Path.Combine(folder, "mxip_myProv_100.provxml"))
                     Assert.StartsWith("<wap-provisioningdoc>", prov)
                     Assert.Contains("type=""EMAIL2""", prov)
                     Assert.Contains("type=""Alltel Axcess Link""", prov)
                     Assert.Contains("value=""mobile.exchange.mail2web.com""", prov)
                     Assert.Contains("<characteristic type=""Mine""/>", prov)
-                    Assert.Contains("CFG:1", File.ReadAllText("Config.txt"))
+                    Assert.Contains("CFG:1", File.ReadAllText(Path.Combine(folder, "Config.txt")))
                     Assert.Contains("buildDSM.exe " & f.projectFolder.Text, File.ReadAllText("OEMizer-BuildDSM.bat"))
                     Assert.EndsWith("++++ Work Complete! ++++" & vbCrLf & vbCrLf, f.oemstatus.Text)
                     Assert.True(f.createOEM.Enabled)
@@ -103,6 +110,7 @@ Public Class CreateOemTests
                     f.navPanel.Items(0).Checked = True
                     f.navPanel.Items(12).Checked = True
                     f.navPanel.Items(13).Checked = True
+                    f.navPanel.Items(14).Checked = True
                     f.regBox.Text = "REGEDIT4" & vbCrLf & "[HKEY_CURRENT_USER\Mine]"
                     f.TextOnlyToolStripMenuItem.PerformClick()
                     Dim rgu As String = File.ReadAllText("PersonalOEM-RGU.txt")

@@ -11,7 +11,7 @@ Public Class DialogTests
         "    <parm name=""InstallDir"" value=""%CE1%\Acme"" translation=""install"" />" & vbCrLf &
         "    <parm name=""NumFiles"" value=""2"" />" & vbCrLf &
         "    <parm name=""NumRegKeys"" value=""2"" />" & vbCrLf &
-        "    <parm name=""NumRegVals"" value=""3"" />" & vbCrLf &
+        "    <parm name=""NumRegVals"" value=""5"" />" & vbCrLf &
         "    <parm name=""NumShortcuts"" value=""1"" />" & vbCrLf &
         "  </characteristic>" & vbCrLf &
         "  <characteristic type=""FileOperation"">" & vbCrLf &
@@ -38,6 +38,8 @@ Public Class DialogTests
         "    <characteristic type=""HKLM\Software\Acme"">" & vbCrLf &
         "      <parm name=""Daemon"" value=""%CE2%\notesd.exe"" datatype=""string"" />" & vbCrLf &
         "      <parm name=""Count"" value=""1A"" datatype=""integer"" />" & vbCrLf &
+        "      <parm name=""Path"" value=""%CE1%\Acme\notes.exe"" datatype=""string"" />" & vbCrLf &
+        "      <parm name=""Home"" value=""%CE1%"" datatype=""string"" />" & vbCrLf &
         "    </characteristic>" & vbCrLf &
         "    <characteristic type=""HKCU\Software\Acme"">" & vbCrLf &
         "      <parm name="""" value=""Notes"" datatype=""string"" />" & vbCrLf &
@@ -95,7 +97,7 @@ Public Class DialogTests
                     Assert.Equal("Application Name: Acme Notes", dialog.appNameLabel.Text)
                     Assert.Equal("File Count: 2", dialog.fileCount.Text)
                     Assert.Equal("Reg Keys: 2", dialog.regKeys.Text)
-                    Assert.Equal("Reg Values: 3", dialog.regValues.Text)
+                    Assert.Equal("Reg Values: 5", dialog.regValues.Text)
                     Assert.Equal("Shortcuts: 1", dialog.shortcuts.Text)
                     Dim rows = f.filesList.Items.Cast(Of ListViewItem).ToList
                     Assert.Equal({"notes.exe|File|\Windows\", "notesd.exe|File|\Windows\Startup\", "Notes.lnk|Shortcut|\Windows\Start Menu\Programs\"},
@@ -107,6 +109,8 @@ Public Class DialogTests
                     Assert.Contains("[HKEY_LOCAL_MACHINE\Software\Acme]" & vbCrLf & "  ""Daemon""=""\\Windows\\notesd.exe""", f.regBox.Text)
                     Assert.Contains("[HKEY_LOCAL_MACHINE\Software\Acme]" & vbCrLf & "  ""Count""=dword:0000001A", f.regBox.Text)
                     Assert.Contains("[HKEY_CURRENT_USER\Software\Acme]" & vbCrLf & "  @=""Notes""", f.regBox.Text)
+                    Assert.Contains("[HKEY_LOCAL_MACHINE\Software\Acme]" & vbCrLf & "  ""Path""=""\\Windows\\notes.exe""", f.regBox.Text)
+                    Assert.Contains("[HKEY_LOCAL_MACHINE\Software\Acme]" & vbCrLf & "  ""Home""=""\\Windows""", f.regBox.Text)
                     Assert.True(f.navPanel.Items(13).Checked)
                 End Sub)
     End Sub

@@ -79,7 +79,8 @@ Public Class SectionRuleTests
                         New Object() {False, True, True, Module1.programAndNotifyOn},
                         New Object() {False, True, False, Module1.programOn},
                         New Object() {False, False, False, Module1.allmute},
-                        New Object() {True, False, False, Module1.allmute}}
+                        New Object() {True, False, True, Module1.eventOn},
+                        New Object() {True, False, False, Module1.eventOn}}
                     For Each c In cases
                         f.setSoundPrograms.Checked = c(1)
                         f.setSoundEvents.Checked = c(0)
@@ -134,22 +135,23 @@ Public Class SectionRuleTests
                     Dim f As Form1 = StartWithPackageFolder()
                     f.navPanel.Items(14).Checked = True
                     f.navPanel.Items(15).Checked = True
-                    Dim pop As New ListViewItem(New String() {"Work", "user", "IMAP4", "in.host", "out.host", "dom", "Ann Smith", "pw", "a@b", "True", "Never", "1", "True", "alt", "altpw", "altdom", "-1", "0"})
+                    Dim pop As New ListViewItem(New String() {"Work", "user", "IMAP4", "in.host", "out.host", "dom", "Ann Smith", "p&w<1", "a@b", "True", "Never", "1", "True", "alt", "altpw", "altdom", "-1", "0"})
                     f.popList.Items.Add(pop)
                     Dim home As ListViewItem = pop.Clone()
                     home.Text = "Home"
                     home.SubItems(9).Text = "False"
                     f.popList.Items.Add(home)
                     Gui.SelectOnly(f.popList, 1)
-                    Dim exchange As New ListViewItem(New String() {"ann", "ex.host", "exdom", "expw", "False", "True", "False", "True", "BODY", "MAILBODY", "ATTACH", "PEAK"})
+                    Dim exchange As New ListViewItem(New String() {"ann", "ex.host", "exdom", "ex&pw", "False", "True", "False", "True", "BODY", "MAILBODY", "ATTACH", "PEAK"})
                     f.exchangeList.Items.Add(exchange)
                     Dim prov As String = WrittenProvxml()
                     Assert.DoesNotMatch("%\w+%", prov)
+                    Xml.Linq.XDocument.Parse(prov)
                     For Each pair As String() In {
                             ({"SERVICENAME", "Work"}), ({"SERVICETYPE", "IMAP4"}), ({"NAME", "Ann Smith"}), ({"INSERVER", "in.host"}), ({"OUTSERVER", "out.host"}),
-                            ({"DOMAIN", "dom"}), ({"AUTHNAME", "user"}), ({"AUTHSECRET", "pw"}), ({"REPLYADDR", "a@b"}), ({"LINGER", "0"}), ({"SMTPSSL", "1"}),
+                            ({"DOMAIN", "dom"}), ({"AUTHNAME", "user"}), ({"AUTHSECRET", "p&amp;w&lt;1"}), ({"REPLYADDR", "a@b"}), ({"LINGER", "0"}), ({"SMTPSSL", "1"}),
                             ({"SMTPALTENABLED", "1"}), ({"SMTPALTUSERNAME", "alt"}), ({"SMTPALTPASSWORD", "altpw"}), ({"SMTPALTDOMAIN", "altdom"}), ({"RETRIEVE", "-1"}), ({"KEEPMAX", "0"}),
-                            ({"User", "ann"}), ({"Server", "ex.host"}), ({"Password", "expw"}), ({"AllowSSL", "0"}),
+                            ({"User", "ann"}), ({"Server", "ex.host"}), ({"Password", "ex&amp;pw"}), ({"AllowSSL", "0"}),
                             ({"PeakFrequency", "PEAK"}), ({"BodyTruncation", "BODY"}), ({"MailBodyTruncation", "MAILBODY"}), ({"MailFileAttachments", "ATTACH"})}
                         Assert.Contains("<parm name=""" & pair(0) & """ value=""" & pair(1) & """/>", prov)
                     Next
