@@ -831,12 +831,11 @@ loopstart:
     End Function
     ''' <summary>
     ''' Returns one initflashfiles.txt line declaring fname in destination as a copy of
-    ''' \Windows\fname. A destination of exactly \Windows\, or an empty one, which means \Windows\,
-    ''' returns nothing. Any other spelling, such as \Windows without the final backslash, still
-    ''' gets a line.
+    ''' \Windows\fname. A destination of exactly \Windows\ returns nothing. Any other spelling, such
+    ''' as \Windows without the final backslash, still gets a line.
     ''' </summary>
     Public Function writeInitFile(ByVal fname As String, ByVal destination As String) As String
-        If destination = "\Windows\" Or destination = "" Then
+        If destination = "\Windows\" Then
             Return ""
         Else
             Return "Directory(""" + destination + """):-File(""" + fname + """,""\Windows\" + fname + """)" + vbCrLf
@@ -1019,15 +1018,13 @@ loopstart:
                     If (i.SubItems(1).Text = "Shortcut") And System.IO.Path.GetExtension(i.Text) <> ".lnk" Then
                         i.Text = i.Text + ".lnk"
                     End If
-                    ' This runs before the empty-destination default below, so it sees the
-                    ' destination as typed; an empty one writes no line, as \Windows\ does.
-                    inittempstring = inittempstring + writeInitFile(i.Text, i.SubItems(2).Text) 'add entry to init file
-                    tempstring2 = ""
                     ' The list item is changed in place, so later runs and the UI also see
-                    ' \Windows\.
+                    ' \Windows\, and writeInitFile writes no line for it.
                     If i.SubItems(2).Text = "" Then
                         i.SubItems(2).Text = "\Windows\"
                     End If
+                    inittempstring = inittempstring + writeInitFile(i.Text, i.SubItems(2).Text) 'add entry to init file
+                    tempstring2 = ""
                     If System.IO.Path.GetExtension(i.Text).ToLower = ".exe" Or System.IO.Path.GetExtension(i.Text).ToLower = ".dll" Then
                         'exe's (both internal and external) and dll's cause problems
                         'First, create the "\Windows\AppMgr\" data since were not worried about space
@@ -1180,23 +1177,23 @@ loopstart:
         Dim sw As New StreamWriter(OEM_FOLDER + Form1.projectFolder.Text + "\option.xml", False, System.Text.Encoding.UTF8)
         sw.WriteLine("<?xml version=""1.0"" encoding=""UTF-8"" standalone=""yes""?>")
         sw.WriteLine("<Items>")
-        sw.WriteLine("<Item name=""" & System.Security.SecurityElement.Escape(Form1.projectName.Text) & """ group=""" & System.Security.SecurityElement.Escape(Form1.projectGroup.Text) & """ checked=""" & Form1.projectEnabled.Checked & """>")
-        sw.WriteLine("<Tip>" + System.Security.SecurityElement.Escape(Form1.projectTip.Text) + "</Tip>")
+        sw.WriteLine("<Item name=""" & SecurityElement.Escape(Form1.projectName.Text) & """ group=""" & SecurityElement.Escape(Form1.projectGroup.Text) & """ checked=""" & Form1.projectEnabled.Checked & """>")
+        sw.WriteLine("<Tip>" + SecurityElement.Escape(Form1.projectTip.Text) + "</Tip>")
         sw.WriteLine("<Guid type=""p"">" + OEM_Guid + "</Guid>")
         If Not Form1.projectAuthor.Text = "" Then
-            sw.WriteLine("<OEMAuthor>" + System.Security.SecurityElement.Escape(Form1.projectAuthor.Text) + "</OEMAuthor>")
+            sw.WriteLine("<OEMAuthor>" + SecurityElement.Escape(Form1.projectAuthor.Text) + "</OEMAuthor>")
         End If
         If Not Form1.projectDate.Text = "" Then
-            sw.WriteLine("<OEMDate>" + System.Security.SecurityElement.Escape(Form1.projectDate.Text) + "</OEMDate>")
+            sw.WriteLine("<OEMDate>" + SecurityElement.Escape(Form1.projectDate.Text) + "</OEMDate>")
         End If
         If Not Form1.projectVersion.Text = "" Then
-            sw.WriteLine("<OEMVersion>" + System.Security.SecurityElement.Escape(Form1.projectVersion.Text) + "</OEMVersion>")
+            sw.WriteLine("<OEMVersion>" + SecurityElement.Escape(Form1.projectVersion.Text) + "</OEMVersion>")
         End If
         If Not Form1.projectAppVersion.Text = "" Then
-            sw.WriteLine("<AppVersion>" + System.Security.SecurityElement.Escape(Form1.projectAppVersion.Text) + "</AppVersion>")
+            sw.WriteLine("<AppVersion>" + SecurityElement.Escape(Form1.projectAppVersion.Text) + "</AppVersion>")
         End If
         If Not Form1.projectWebsite.Text = "" Then
-            sw.WriteLine("<AppAuthorURL>" + System.Security.SecurityElement.Escape(Form1.projectWebsite.Text) + "</AppAuthorURL>")
+            sw.WriteLine("<AppAuthorURL>" + SecurityElement.Escape(Form1.projectWebsite.Text) + "</AppAuthorURL>")
         End If
         sw.WriteLine("</Item>")
         sw.WriteLine("</Items>")
@@ -1234,15 +1231,15 @@ loopstart:
                     temp = Form1.readResource("zzmxip_imapNpop_100.provxml")
                     ' Each account gets a fresh random GUID, so the file differs on every run.
                     temp = temp.Replace("%GUID%", System.Guid.NewGuid.ToString)
-                    temp = temp.Replace("%serviceName%", System.Security.SecurityElement.Escape(itm.SubItems(0).Text))
-                    temp = temp.Replace("%name%", System.Security.SecurityElement.Escape(itm.SubItems(6).Text))
+                    temp = temp.Replace("%serviceName%", SecurityElement.Escape(itm.SubItems(0).Text))
+                    temp = temp.Replace("%name%", SecurityElement.Escape(itm.SubItems(6).Text))
                     temp = temp.Replace("%serviceType%", itm.SubItems(2).Text)
-                    temp = temp.Replace("%inServer%", System.Security.SecurityElement.Escape(itm.SubItems(3).Text))
-                    temp = temp.Replace("%outServer%", System.Security.SecurityElement.Escape(itm.SubItems(4).Text))
-                    temp = temp.Replace("%domain%", System.Security.SecurityElement.Escape(itm.SubItems(5).Text))
-                    temp = temp.Replace("%authName%", System.Security.SecurityElement.Escape(itm.SubItems(1).Text))
-                    temp = temp.Replace("%autSecret%", System.Security.SecurityElement.Escape(itm.SubItems(7).Text))
-                    temp = temp.Replace("%replyAddr%", System.Security.SecurityElement.Escape(itm.SubItems(8).Text))
+                    temp = temp.Replace("%inServer%", SecurityElement.Escape(itm.SubItems(3).Text))
+                    temp = temp.Replace("%outServer%", SecurityElement.Escape(itm.SubItems(4).Text))
+                    temp = temp.Replace("%domain%", SecurityElement.Escape(itm.SubItems(5).Text))
+                    temp = temp.Replace("%authName%", SecurityElement.Escape(itm.SubItems(1).Text))
+                    temp = temp.Replace("%autSecret%", SecurityElement.Escape(itm.SubItems(7).Text))
+                    temp = temp.Replace("%replyAddr%", SecurityElement.Escape(itm.SubItems(8).Text))
                     If itm.SubItems(9).Text = "True" Then
                         temp = temp.Replace("%authRequired%", "1")
                     Else
@@ -1261,9 +1258,9 @@ loopstart:
                     Else
                         temp = temp.Replace("%SMTPALT%", "0")
                     End If
-                    temp = temp.Replace("%SMTPALTUSER%", System.Security.SecurityElement.Escape(itm.SubItems(13).Text))
-                    temp = temp.Replace("%SMTPALTPASS%", System.Security.SecurityElement.Escape(itm.SubItems(14).Text))
-                    temp = temp.Replace("%SMTPALTDOMAIN%", System.Security.SecurityElement.Escape(itm.SubItems(15).Text))
+                    temp = temp.Replace("%SMTPALTUSER%", SecurityElement.Escape(itm.SubItems(13).Text))
+                    temp = temp.Replace("%SMTPALTPASS%", SecurityElement.Escape(itm.SubItems(14).Text))
+                    temp = temp.Replace("%SMTPALTDOMAIN%", SecurityElement.Escape(itm.SubItems(15).Text))
                     temp = temp.Replace("%retrieve%", itm.SubItems(16).Text)
                     temp = temp.Replace("%keepmax%", itm.SubItems(17).Text)
                     sw.WriteLine(temp)
@@ -1325,10 +1322,10 @@ loopstart:
                 For Each itm In Form1.exchangeList.Items
                     Dim temp As String = ""
                     temp = Form1.readResource("zzmxip_mail2web_100.provxml")
-                    temp = temp.Replace("%user%", System.Security.SecurityElement.Escape(itm.SubItems(0).Text))
-                    temp = temp.Replace("%server%", System.Security.SecurityElement.Escape(itm.SubItems(1).Text))
-                    temp = temp.Replace("%domain%", System.Security.SecurityElement.Escape(itm.SubItems(2).Text))
-                    temp = temp.Replace("%pass%", System.Security.SecurityElement.Escape(itm.SubItems(3).Text))
+                    temp = temp.Replace("%user%", SecurityElement.Escape(itm.SubItems(0).Text))
+                    temp = temp.Replace("%server%", SecurityElement.Escape(itm.SubItems(1).Text))
+                    temp = temp.Replace("%domain%", SecurityElement.Escape(itm.SubItems(2).Text))
+                    temp = temp.Replace("%pass%", SecurityElement.Escape(itm.SubItems(3).Text))
                     ' Only the exact text False gives 0; anything else, including an empty cell,
                     ' gives 1.
                     If itm.SubItems(4).Text = "False" Then
