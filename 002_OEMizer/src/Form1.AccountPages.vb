@@ -278,7 +278,7 @@ Partial Public Class Form1
         popSMTPAltPassword.Enabled = popAltSMTP.Checked
         popSMTPAltDomain.Enabled = popAltSMTP.Checked
     End Sub
-    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles newExchange.Click
+    Private Sub newExchange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles newExchange.Click
         'Add a new user to the exchange users list
         Dim inserted As New ListViewItem
         inserted.Text = "NewUser" 'username
@@ -537,7 +537,7 @@ Partial Public Class Form1
     ''' This handles DragOver and accepts any file drop. Filtering by extension happens only on
     ''' drop.
     ''' </summary>
-    Private Sub provBox_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles provBox.DragOver
+    Private Sub provBox_DragOver(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles provBox.DragOver
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             e.Effect = DragDropEffects.Copy
         Else

@@ -8,7 +8,7 @@ Imports CabLib
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private Sub ListView1_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles navPanel.Resize
+    Private Sub navPanel_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles navPanel.Resize
         ' The first column tracks the navigation pane's width, less 15 pixels; a 200-pixel pane
         ' gives a 185-pixel column.
         navPanel.Columns(0).Width = SplitContainer2.Panel1.Width - 15
@@ -87,7 +87,7 @@ Partial Public Class Form1
         setBTVisible.Enabled = setBTHardReset.Checked
     End Sub
 
-    Private Sub ListView1_ItemCheck(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ItemCheckEventArgs) Handles navPanel.ItemCheck
+    Private Sub navPanel_ItemCheck(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ItemCheckEventArgs) Handles navPanel.ItemCheck
         ' Items without a Tag have no panel behind them, so their check changes are ignored.
         If navPanel.Items(e.Index).Tag Is Nothing = True Then Exit Sub
         Dim panelID As String = navPanel.Items(e.Index).Tag
@@ -106,7 +106,7 @@ Partial Public Class Form1
         SplitContainer2.Panel2.Controls.Find(panelID, False)(0).Enabled = Convert.ToBoolean(Convert.ToInt32(e.NewValue))
     End Sub
 
-    Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pieWarning.CheckedChanged
+    Private Sub pieWarning_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pieWarning.CheckedChanged
         pieCache.Enabled = pieWarning.Checked
         pieCookies.Enabled = pieWarning.Checked
         pieHistory.Enabled = pieWarning.Checked
@@ -140,7 +140,7 @@ Partial Public Class Form1
         buttonList.SelectedItems.Item(0).SubItems.Item(1).Text = assignText.Text
     End Sub
 
-    Private Sub PictureBox1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles setTapDots.Click
+    Private Sub setTapDots_Click(ByVal sender As Object, ByVal e As EventArgs) Handles setTapDots.Click
         ' The dialog result is not checked; on Cancel the color keeps its last value, so the
         ' swatch is simply reassigned unchanged.
         ColorDialog1.ShowDialog()
@@ -174,7 +174,7 @@ Partial Public Class Form1
         OwnerAddress.Text = tmpstr
     End Sub
 
-    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles guidButton.Click
+    Private Sub guidButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles guidButton.Click
         OEM_Guid = GenerateGUID()
         guidBox.Text = OEM_Guid
     End Sub
