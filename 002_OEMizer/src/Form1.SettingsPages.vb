@@ -165,11 +165,11 @@ Partial Public Class Form1
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         ' The five fields are always joined in this order, with commas between them: name,
         ' company, address, phone, email.
-        Dim tmpstr As String = fillHex(StringToHex(ownerName.Text), 216) + ","
-        tmpstr = tmpstr & fillHex(StringToHex(ownercompany.Text), 216) + ","
-        tmpstr = tmpstr & fillHex(StringToHex(OwnerAddress.Text), 1116) + ","
-        tmpstr = tmpstr & fillHex(StringToHex(ownerPhone.Text), 150) + ","
-        tmpstr = tmpstr + fillHex(StringToHex(OwnerEmail.Text), 221)
+        Dim tmpstr As String = fillHex(StringToHex(ownerName.Text), OwnerMax) + ","
+        tmpstr = tmpstr & fillHex(StringToHex(ownercompany.Text), companymax) + ","
+        tmpstr = tmpstr & fillHex(StringToHex(OwnerAddress.Text), AddressMax) + ","
+        tmpstr = tmpstr & fillHex(StringToHex(ownerPhone.Text), phoneMax) + ","
+        tmpstr = tmpstr + fillHex(StringToHex(OwnerEmail.Text), emailMax)
         tmpstr = splitHex(tmpstr, 23, 25)
         OwnerAddress.Text = tmpstr
     End Sub

@@ -464,8 +464,8 @@ loopstart:
             ' name, company, address, phone, e-mail. Padding each field keeps the later fields at
             ' the same offset whatever the text length. With non-empty text the fields are 72, 72,
             ' 372, 50 and 73 bytes, 639 in all.
-            strOwner = fillHex(StringToHex(Form1.ownerName.Text), 216) + ","
-            strOwner = strOwner + fillHex(StringToHex(Form1.ownercompany.Text), 216) + ","
+            strOwner = fillHex(StringToHex(Form1.ownerName.Text), OwnerMax) + ","
+            strOwner = strOwner + fillHex(StringToHex(Form1.ownercompany.Text), companymax) + ","
             strOwner = strOwner + fillHex(StringToHex(Form1.OwnerAddress.Text), AddressMax) + ","
             strOwner = strOwner + fillHex(StringToHex(Form1.ownerPhone.Text), phoneMax) + ","
             strOwner = strOwner + fillHex(StringToHex(Form1.OwnerEmail.Text), emailMax)
