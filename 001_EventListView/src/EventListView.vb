@@ -165,7 +165,7 @@ Public Class CustomDrawHandler
             Dim header As Win32.NMHDR = msg.GetLParam(GetType(Win32.NMHDR))
             ' Only custom-draw notifications sent by this control's own window are taken.
             ' Because this uses And rather than AndAlso, both sides are always evaluated.
-            If (header.code = Win32.NM_CUSTOMDRAW And CType(header.hwndFrom, IntPtr) = m_interfaceCustDraw.Handel) Then
+            If (header.code = Win32.NM_CUSTOMDRAW And header.hwndFrom = m_interfaceCustDraw.Handel) Then
                 ' GetLParam returns a marshaled copy. Changes that handlers make to nmcd do
                 ' not reach the control's native structure; only the returned flags do.
                 Dim nmcd As Win32.NMCUSTOMDRAW = _

@@ -76,7 +76,7 @@ Partial Public Class Form1
         Dim sr As IO.StreamReader
         ' Embedded resources are looked up as "<assembly name>.<fname>", so fname must include any
         ' folder prefix used in the resource name.
-        Dim t_base = Assembly.GetExecutingAssembly.GetName.Name.ToString
+        Dim t_base = Assembly.GetExecutingAssembly.GetName.Name
         sr = New IO.StreamReader(Assembly.GetExecutingAssembly.GetManifestResourceStream(t_base & "." & fname))
         readResource = sr.ReadToEnd
         sr.Close()
@@ -410,9 +410,6 @@ Partial Public Class Form1
 
     Private Sub createOEM_ButtonClick(ByVal sender As Object, ByVal e As EventArgs) Handles createOEM.ButtonClick
 
-        Dim m_outfile As String
-
-        m_outfile = OEM_FOLDER + projectFolder.Text + "\" + OEM_Guid + ".rgu"
         If projectName.Text = "" Then
             MsgBox("You must name your project.")
             oemInfoPanel.Dock = DockStyle.Fill

@@ -57,7 +57,6 @@ Module Module1
     Public Function HexToString(ByVal HexToStr As String) As String
         Dim Temp As String
         Dim RetStr As String = ""
-        Dim NewPos As Long
         Dim pos As Long
 
         For pos = 1 To Len(HexToStr) Step 3
@@ -71,7 +70,6 @@ Module Module1
     Public Function StringToHex(ByVal StrToHex As String) As String
         Dim Temp As String
         Dim RetStr As String = ""
-        Dim NewPos As Long
         Dim Val As Long
 
         For Val = 1 To StrToHex.Length
@@ -93,7 +91,6 @@ Module Module1
         StringToHex = RetStr
     End Function
     Public Function splitHex(ByVal inString As String, ByVal whereToSplit As Integer, ByVal wheretosplit2 As Integer) As String
-        Dim Temp As String = inString
         Dim outstring, Val, outstring2 As String
         ' Lengths here are counted in bytes, and each "XX," takes three characters. The first line
         ' holds whereToSplit bytes and each later line holds wheretosplit2 bytes. Every line but
@@ -1665,12 +1662,10 @@ loopstart:
             Exit Sub
         End If
         Dim idx As Integer = 0
-        Dim ctlname, cgroup As String
+        Dim ctlname As String
         ctlname = ""
-        cgroup = ""
         Dim actltype As Object
 
-        Dim newcontrols As String = ""
         Dim infile As New StreamReader("OEMizer.ini")
         Dim curgroup As String = ""
         While Not infile.EndOfStream

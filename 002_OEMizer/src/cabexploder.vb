@@ -13,8 +13,6 @@ Public Class cabexploder
 
         filesList2.Items.Clear()
         importRegs.Text = ""
-        Dim iconsAdded As Boolean = False
-        Dim fCount As Integer = 0
         ' The extraction folder sits beside the executable and is named after the lower-cased cab
         ' name with ".cab" replaced, e.g. "Setup.CAB" becomes "setup_temp". inCab must be set
         ' before the form loads.
