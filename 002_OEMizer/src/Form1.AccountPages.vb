@@ -520,8 +520,8 @@ Partial Public Class Form1
         Try
             Dim files() As String = e.Data.GetData(DataFormats.FileDrop)
             For Each pr As String In files
-                Dim obl As String = GetExtension(pr)
-                If obl = ".provxml" Then
+                Dim extension As String = GetExtension(pr)
+                If extension = ".provxml" Then
                     'We've found a provisioning file.
                     Dim provSR As New StreamReader(pr)
                     Dim provData As String = provSR.ReadToEnd
@@ -552,8 +552,8 @@ Partial Public Class Form1
         Try
             Dim files() As String = e.Data.GetData(DataFormats.FileDrop)
             For Each pr As String In files
-                Dim obl As String = GetExtension(pr)
-                If obl = ".reg" Or obl = ".rgu" Then
+                Dim extension As String = GetExtension(pr)
+                If extension = ".reg" Or extension = ".rgu" Then
                     'We've found a registry file.
                     Dim regSR As New StreamReader(pr)
                     Dim regData As String = regSR.ReadToEnd

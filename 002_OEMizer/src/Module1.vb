@@ -371,7 +371,7 @@ loopstart:
             If Form1.setSkipAutorun.Checked Then
                 tempstring = tempstring + disableAutoRun + vbCrLf
             End If
-            Dim stringtempstring As String = ""
+            Dim zoneText As String = ""
             ' Each zone writes GMT_OFFSET through writeReg, which opens the Clock key, so the
             ' AppInfo, AppState, TZIndex and HomeDST entries after it fall under that key. The
             ' backslash and line break inside AppInfo continue the hex value onto a second line.
@@ -380,49 +380,49 @@ loopstart:
                 ' "Do Not Set" and an empty box write nothing here and are skipped again below.
                 Case ""
                 Case "(GMT-03:30) Newfoundland Standard Time"
-                    stringtempstring = Form1.readResource("nst.txt")
+                    zoneText = Form1.readResource("nst.txt")
                     tempstring = tempstring + writeReg("[HKEY_LOCAL_MACHINE\Software\Microsoft\Clock]", "GMT_OFFSET", "000000D2", "dword:")
                     tempstring = tempstring + writeEntry("AppInfo", "01,00,00,00,80,01,00,00,3C,00,00,00,00,00,00,00,01,00,00,00,3A,01,00,\" + vbCrLf + "00,69,00,00,00,00,00,00,00,00,00,00,00", "hex:")
                     tempstring = tempstring + writeEntry("AppState", "11", "hex:")
                     tempstring = tempstring + writeEntry("TZIndex", eventOn, "dword:")
                     tempstring = tempstring + writeEntry("HomeDST", "00000001", "dword:")
                 Case "(GMT-04:00) Atlantic Standard Time"
-                    stringtempstring = Form1.readResource("ast.txt")
+                    zoneText = Form1.readResource("ast.txt")
                     tempstring = tempstring + writeReg("[HKEY_LOCAL_MACHINE\Software\Microsoft\Clock]", "GMT_OFFSET", "000000F0", "dword:")
                     tempstring = tempstring + writeEntry("AppInfo", "01,00,00,00,80,01,00,00,32,00,00,00,00,00,00,00,01,00,00,00,3A,01,00,\" + vbCrLf + "00,69,00,00,00,00,00,00,00,00,00,00,00", "hex:")
                     tempstring = tempstring + writeEntry("AppState", "11", "hex:")
                     tempstring = tempstring + writeEntry("TZIndex", eventOn, "dword:")
                     tempstring = tempstring + writeEntry("HomeDST", "00000001", "dword:")
                 Case "(GMT-05:00) Eastern Standard Time"
-                    stringtempstring = Form1.readResource("est.txt")
+                    zoneText = Form1.readResource("est.txt")
                     tempstring = tempstring + writeReg("[HKEY_LOCAL_MACHINE\Software\Microsoft\Clock]", "GMT_OFFSET", "0000012C", "dword:")
                     tempstring = tempstring + writeEntry("AppInfo", "01,00,00,00,80,01,00,00,23,00,00,00,00,00,00,00,01,00,00,00,3A,01,00,\" + vbCrLf + "00,69,00,00,00,00,00,00,00,01,00,00,00", "hex:")
                     tempstring = tempstring + writeEntry("AppState", "11", "hex:")
                     tempstring = tempstring + writeEntry("TZIndex", eventOn, "dword:")
                     tempstring = tempstring + writeEntry("HomeDST", "00000001", "dword:")
                 Case "(GMT-06:00) Central Standard Time"
-                    stringtempstring = Form1.readResource("cst.txt")
+                    zoneText = Form1.readResource("cst.txt")
                     tempstring = tempstring + writeReg("[HKEY_LOCAL_MACHINE\Software\Microsoft\Clock]", "GMT_OFFSET", "00000168", "dword:")
                     tempstring = tempstring + writeEntry("AppInfo", "01,00,00,00,80,01,00,00,14,00,00,00,00,00,00,00,01,00,00,00,3A,01,00,\" + vbCrLf + "00,69,00,00,00,00,00,00,00,01,00,00,00", "hex:")
                     tempstring = tempstring + writeEntry("AppState", "11", "hex:")
                     tempstring = tempstring + writeEntry("TZIndex", eventOn, "dword:")
                     tempstring = tempstring + writeEntry("HomeDST", "00000001", "dword:")
                 Case "(GMT-07:00) Mountain Standard Time"
-                    stringtempstring = Form1.readResource("mst.txt")
+                    zoneText = Form1.readResource("mst.txt")
                     tempstring = tempstring + writeReg("[HKEY_LOCAL_MACHINE\Software\Microsoft\Clock]", "GMT_OFFSET", "000001A4", "dword:")
                     tempstring = tempstring + writeEntry("AppInfo", "01,00,00,00,80,01,00,00,0A,00,00,00,00,00,00,00,01,00,00,00,3A,01,00,\" + vbCrLf + "00,69,00,00,00,00,00,00,00,00,00,00,00", "hex:")
                     tempstring = tempstring + writeEntry("AppState", "11", "hex:")
                     tempstring = tempstring + writeEntry("TZIndex", eventOn, "dword:")
                     tempstring = tempstring + writeEntry("HomeDST", "00000001", "dword:")
                 Case "(GMT-08:00) Pacific Standard Time"
-                    stringtempstring = Form1.readResource("pst.txt")
+                    zoneText = Form1.readResource("pst.txt")
                     tempstring = tempstring + writeReg("[HKEY_LOCAL_MACHINE\Software\Microsoft\Clock]", "GMT_OFFSET", "000001E0", "dword:")
                     tempstring = tempstring + writeEntry("AppInfo", "01,00,00,00,80,01,00,00,04,00,00,00,00,00,00,00,01,00,00,00,3A,01,00,\" + vbCrLf + "00,69,00,00,00,00,00,00,00,00,00,00,00", "hex:")
                     tempstring = tempstring + writeEntry("AppState", "11", "hex:")
                     tempstring = tempstring + writeEntry("TZIndex", eventOn, "dword:")
                     tempstring = tempstring + writeEntry("HomeDST", "00000001", "dword:")
                 Case "(GMT-09:00) Alaskan Standard Time"
-                    stringtempstring = Form1.readResource("alk.txt")
+                    zoneText = Form1.readResource("alk.txt")
                     tempstring = tempstring + writeReg("[HKEY_LOCAL_MACHINE\Software\Microsoft\Clock]", "GMT_OFFSET", "0000021C", "dword:")
                     tempstring = tempstring + writeEntry("AppInfo", "01,00,00,00,80,01,00,00,03,00,00,00,00,00,00,00,01,00,00,00,3A,01,00,\" + vbCrLf + "00,69,00,00,00,00,00,00,00,00,00,00,00", "hex:")
                     tempstring = tempstring + writeEntry("AppState", "11", "hex:")
@@ -433,7 +433,7 @@ loopstart:
             ' Zone text not listed above still reaches this block. It adds no resource text but
             ' still writes the time sync entries when syncTime is checked.
             If Form1.setTZone.Text <> "Do Not Set" And Form1.setTZone.Text <> "" Then
-                tempstring = tempstring + stringtempstring
+                tempstring = tempstring + zoneText
                 If Form1.syncTime.Checked Then
                     tempstring = tempstring & writeReg("[HKEY_LOCAL_MACHINE\Drivers\BuiltIn\RIL]", "NITZEnable", "00000001", "dword:")
                     tempstring = tempstring & writeReg("[HKEY_CURRENT_USER\CONTROLPANEL\PHONEEXTENDFUNCTION\CDMA]", "SyncSystemTime", "00000001", "dword:")
@@ -1199,9 +1199,9 @@ loopstart:
         sw.Close()
         writeToStatus("---Created Option.xml")
         ' File.Create makes or truncates the file; nothing is written to it.
-        Dim my_map As FileStream = File.Create(OEM_FOLDER + Form1.projectFolder.Text + "\" + OEM_Guid + ".dsm")
-        my_map.Flush()
-        my_map.Close()
+        Dim dsmFile As FileStream = File.Create(OEM_FOLDER + Form1.projectFolder.Text + "\" + OEM_Guid + ".dsm")
+        dsmFile.Flush()
+        dsmFile.Close()
         writeToStatus("---Created blank " + OEM_Guid + ".dsm")
 
     End Sub

@@ -52,19 +52,19 @@ Public Class cabexploder
             If Not Xin.IsStartElement Then
                 Exit While
             End If
-            Dim fileName As String = Xin.GetAttribute("name")
-            Dim filename2 As String = Xin.GetAttribute("value")
-            Select Case fileName
+            Dim parmName As String = Xin.GetAttribute("name")
+            Dim parmValue As String = Xin.GetAttribute("value")
+            Select Case parmName
                 Case "AppName"
-                    Me.appNameLabel.Text = "Application Name: " & filename2
+                    Me.appNameLabel.Text = "Application Name: " & parmValue
                 Case "NumFiles"
-                    Me.fileCount.Text = "File Count: " & filename2
+                    Me.fileCount.Text = "File Count: " & parmValue
                 Case "NumRegKeys"
-                    Me.regKeys.Text = "Reg Keys: " & filename2
+                    Me.regKeys.Text = "Reg Keys: " & parmValue
                 Case "NumRegVals"
-                    Me.regValues.Text = "Reg Values: " & filename2
+                    Me.regValues.Text = "Reg Values: " & parmValue
                 Case "NumShortcuts"
-                    Me.shortcuts.Text = "Shortcuts: " & filename2
+                    Me.shortcuts.Text = "Shortcuts: " & parmValue
             End Select
         End While
         Xin.Close()

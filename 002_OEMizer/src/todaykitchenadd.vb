@@ -3,16 +3,16 @@ Imports System.IO
 Public Class todaykitchenadd
 
     Private Sub todaykitchenadd_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim entry, inifile As String
+        Dim entry, rguFile As String
 
         addTodayList.Items.Clear()
         entry = "[HKEY_LOCAL_MACHINE\Software\Microsoft\Today\Items\"
         ' The OEM folder is expected beside the application's folder, not inside it, and only its
         ' direct subfolders are scanned.
         For Each strSubDir As String In Directory.GetDirectories(Directory.GetParent(My.Application.Info.DirectoryPath).ToString + "\OEM")
-            For Each inifile In Directory.GetFiles(strSubDir)
-                If Path.GetExtension(inifile) = ".rgu" Then
-                    Dim sr As New StreamReader(inifile)
+            For Each rguFile In Directory.GetFiles(strSubDir)
+                If Path.GetExtension(rguFile) = ".rgu" Then
+                    Dim sr As New StreamReader(rguFile)
                     Do While Not sr.EndOfStream
                         Dim line As String = sr.ReadLine()
                         line = line.Trim
